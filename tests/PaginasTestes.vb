@@ -91,7 +91,7 @@ Public Class PaginasTestes
         Barras(Pagina("GraficoBarrasPorGrupo.aspx?ano=2023"),
                "[['Grupo', 'Despesa'], ['Assistente Operacional', 700000.40], ['Assistente Técnico', 167000.40], ['Docente', 4030000.75]]",
                "Despesa por grupo em 2023", "'#3366cc'")
-        Assert.Contains("'title': 'Despesa por grupo em 2024'", Pagina("GraficoBarrasPorGrupo.aspx?ano=2023.5"))
+        Assert.Contains("'title': 'Despesa por grupo em 2024'", Pagina("GraficoBarrasPorGrupo.aspx?ano=2023.4"))
     End Sub
 
 End Class
