@@ -38,8 +38,9 @@ Public Class LeitorDespesa
         For Each l In Linhas
             Dim i = Array.IndexOf(anos, l.Ano)
             If i >= 0 AndAlso filtro(l) Then
-                If Not resultado.ContainsKey(chave(l)) Then resultado(chave(l)) = New Decimal(anos.Length - 1) {}
-                resultado(chave(l))(i) += l.Valor
+                Dim k = chave(l)
+                If Not resultado.ContainsKey(k) Then resultado(k) = New Decimal(anos.Length - 1) {}
+                resultado(k)(i) += l.Valor
             End If
         Next
         Return resultado
